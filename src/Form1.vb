@@ -847,10 +847,13 @@ Public Class Form1
                                 Exit Do
                             Else
 
-                                ' After a match the stripped suffix is put back, so the next word
-                                ' still treats this rule as continuing.
+                                ' The stripped suffix is put back, here after a match and below
+                                ' after a failed test, so the next word still treats this rule as
+                                ' continuing.
                                 strJZ(strWycz) = strJZ(strWycz) & "+go"
                             End If
+                        ElseIf 规则继续执行标志 Then
+                            strJZ(strWycz) = strJZ(strWycz) & "+go"
                         End If
                         strWycz = strWycz + 1
                     Loop
