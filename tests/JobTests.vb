@@ -79,11 +79,11 @@ Public Class JobTests
                               form.Button10.PerformClick()
                               form.Button13.PerformClick()
                               Assert.True(form.Button7.Visible)
-                              form.TextBox3.Text = "((长度 = 2) and 包含[j])"
+                              form.TextBox3.Text = " 1.人机速记.拼音编码+-1.人机速记.字角编码"
                               form.Button7.PerformClick()
-                              Assert.NotEqual("((长度 = 2) and 包含[j])", form.TextBox3.Text)
-                              Assert.Equal(Form1.readaccess11("((长度 = 2) and 包含[j])"), form.TextBox3.Text)
-                              Assert.Equal("((长度 = 2) and 包含[j])", Form1.readaccess22(form.TextBox3.Text))
+                              Assert.NotEqual(" 1.人机速记.拼音编码+-1.人机速记.字角编码", form.TextBox3.Text)
+                              Assert.Equal(Form1.readaccess11(" 1.人机速记.拼音编码+-1.人机速记.字角编码"), form.TextBox3.Text)
+                              Assert.Equal(" 1.人机速记.拼音编码+-1.人机速记.字角编码", Form1.readaccess22(form.TextBox3.Text))
                               form.Button9.PerformClick()
                               Assert.False(form.Button7.Visible)
                               form.Button11.PerformClick()

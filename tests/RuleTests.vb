@@ -70,8 +70,8 @@ Public Class RuleTests
     Public Sub RuleTextEncoding()
         Assert.Equal("0", Form1.readaccess1("A", 1))
         Assert.Equal("A", Form1.readaccess2("0", 1))
-        Dim encoded = Form1.readaccess11(" 1.人机速记.字角编码(2)+-2.人机速记.字角编码")
-        Assert.NotEqual(" 1.人机速记.字角编码(2)+-2.人机速记.字角编码", encoded)
-        Assert.Equal(" 1.人机速记.字角编码(2)+-2.人机速记.字角编码", Form1.readaccess22(encoded))
+        Dim encoded = Form1.readaccess11(" 1.人机速记.拼音编码+-1.人机速记.字角编码")
+        Assert.NotEqual(" 1.人机速记.拼音编码+-1.人机速记.字角编码", encoded)
+        Assert.Equal(" 1.人机速记.拼音编码+-1.人机速记.字角编码", Form1.readaccess22(encoded))
     End Sub
 End Class
