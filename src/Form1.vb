@@ -40,9 +40,10 @@ Public Class Form1
         S = UCase(S)
 
 
-        ' TRUE is 4 characters and FALSE is 5, so the loop stops once one word is left. Any other
-        ' leftover longer than 5 characters keeps it running forever.
+        ' TRUE is 4 characters and FALSE is 5, so the loop stops once one word is left. A pass that
+        ' rewrites nothing stops it too, and the leftover is returned as it is.
         Do While Len(S) > 5
+            strTemp = S
 
             If InStr(S, "TRUE AND TRUE") <> 0 Then S = Replace(S, "TRUE AND TRUE", "TRUE")
             If InStr(S, "TRUE AND FALSE") <> 0 Then S = Replace(S, "TRUE AND FALSE", "FALSE")
@@ -53,6 +54,7 @@ Public Class Form1
             If InStr(S, "FALSE OR FALSE") <> 0 Then S = Replace(S, "FALSE OR FALSE", "FALSE")
             If InStr(S, "FALSE OR TRUE") <> 0 Then S = Replace(S, "FALSE OR TRUE", "TRUE")
 
+            If S = strTemp Then Exit Do
         Loop
         strTemp = S
         Return strTemp
@@ -281,6 +283,8 @@ Public Class Form1
         ' Returns the first value of the column. Each later value that is not already a substring
         ' of the result is appended in brackets: rows 甲, 乙, 甲 give "甲(乙)". Each appended value
         ' raises 重复行数总标志, which forces the line to be written. Any failure returns "".
+        Dim objConn As OleDbConnection = Nothing
+        Dim objConn2 As OleDbConnection = Nothing
         Try
             Dim jq As Integer = 0
             Dim jq2 As Integer = 0
@@ -292,7 +296,7 @@ Public Class Form1
             '声明数据库连接对象
             Dim strConn As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & mdbfilename & "; Persist Security Info=False"
             '"Microsoft.Jet.OLEDB.4.0;使用的驱动程序，, Persist Security Info=False不获取密码
-            Dim objConn As New OleDbConnection(strConn)
+            objConn = New OleDbConnection(strConn)
             While Not (objConn.State = ConnectionState.Open)
                 objConn.Open()
             End While
@@ -312,7 +316,7 @@ Public Class Form1
             objConn.Dispose()
 
             '声明数据库连接对象
-            Dim objConn2 As New OleDbConnection(strConn)
+            objConn2 = New OleDbConnection(strConn)
             objConn2.Open()
             Dim cmd2 As OleDbCommand = New OleDbCommand()
             cmd2.Connection = objConn2
@@ -359,6 +363,9 @@ Public Class Form1
             objConn2.Dispose()
             Return readaccess重复
         Catch MyError As Exception
+            ' Closing a connection closes its reader too.
+            If objConn IsNot Nothing Then objConn.Close()
+            If objConn2 IsNot Nothing Then objConn2.Close()
             readaccess重复 = ""
             重复行数标志 = 0
             Return readaccess重复
@@ -409,6 +416,7 @@ Public Class Form1
         ' 10001 slots. A row that decodes to "" ends the list early for callers. On error the
         ' entries read so far are returned, and the unfilled slots compare equal to "".
         Dim strReturn(10000) As String
+        Dim objConn As OleDbConnection = Nothing
         Try
             Dim jq As Integer = 0
             Dim jq2 As Integer = 0
@@ -417,7 +425,7 @@ Public Class Form1
             jq2 = InStr(Sqlstring, "]")
             strColumnName = Mid(Sqlstring, jq, jq2 - jq)
             Dim strConn As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & mdbfilename & "; Persist Security Info=False"
-            Dim objConn As New OleDbConnection(strConn)
+            objConn = New OleDbConnection(strConn)
             While Not (objConn.State = ConnectionState.Open)
                 objConn.Open()
 
@@ -444,6 +452,8 @@ Public Class Form1
             读条件规则数据库 = strReturn
             Return strReturn
         Catch MyError As Exception
+            ' Closing the connection closes its reader too.
+            If objConn IsNot Nothing Then objConn.Close()
             读条件规则数据库 = strReturn
             Return strReturn
         End Try
@@ -484,8 +494,7 @@ Public Class Form1
                 Dim strqian As String = ""
                 jmj = 1
                 ' Collects the digits and minus signs just before the keyword as the position, for
-                ' example "-3不等于[a]" gives "-3". With no position the term is never replaced, so
-                ' InStr keeps finding it and this loop does not end.
+                ' example "-3不等于[a]" gives "-3". A term with no position makes the condition False.
                 Do While InStr(k, "不等于[") - jmj >= 1 AndAlso InStr("0123456789-", Mid(k, InStr(k, "不等于[") - jmj, 1)) >= 1
                     strqian = Mid(k, InStr(k, "不等于[") - jmj, 1) & strqian
                     jmj = jmj + 1
@@ -501,6 +510,8 @@ Public Class Form1
                     Else
                         k = Replace(k, strqian + "不等于[" + jmS + "]", " True ")
                     End If
+                Else
+                    Return False
                 End If
             Loop
             '不等于转换完成
@@ -526,6 +537,8 @@ Public Class Form1
                     Else
                         k = Replace(k, strqian + "等于[" + jmS + "]", " False ")
                     End If
+                Else
+                    Return False
                 End If
             Loop
 
@@ -633,6 +646,8 @@ Public Class Form1
     End Sub
     '主要处理模块
     Private Sub 文章重复数据全取处理()
+        Dim txReader1 As System.IO.StreamReader = Nothing
+        Dim txWrite1 As System.IO.StreamWriter = Nothing
         Try
             If Not My.Computer.FileSystem.FileExists(Application.StartupPath & "\rjsjzd.dat") Then
                 MsgBox("rjsjzd.dat文件不存在！！！")
@@ -691,13 +706,11 @@ Public Class Form1
             Dim strJZ() As String = 读条件规则数据库(条件规则, Application.StartupPath & "\rjsjtj.dat")
             Dim strRJ() As String = 读条件规则数据库(这种规则, Application.StartupPath & "\rjsjtj.dat")
 
-            Dim txReader1 As System.IO.StreamReader
             txReader1 = My.Computer.FileSystem.OpenTextFileReader(My.Computer.FileSystem.GetParentPath(TextBox3.Text) & "\" & Replace(My.Computer.FileSystem.GetName(TextBox3.Text), ".txt", "") & "(删除空行).txt", Encoding.Default)
             Dim 段落 As String
             Dim strSL As String = ""
             Dim strslong As Integer = 0
             Dim icoun As Integer = 0
-            Dim txWrite1 As System.IO.StreamWriter
             txWrite1 = My.Computer.FileSystem.OpenTextFileWriter(My.Computer.FileSystem.GetParentPath(TextBox3.Text) & "\" & Replace(My.Computer.FileSystem.GetName(TextBox3.Text), ".txt", "") & "(翻译后结果).txt", False, Encoding.Default)
             Do
                 ' DoEvents keeps the form responsive during the run and lets the pause and hide
@@ -832,6 +845,7 @@ Public Class Form1
                                     System.Windows.Forms.Application.DoEvents()
                                     '在此结束加入处理
                                 Next
+                                strSL = strSL222
                             Loop
 
                             ' Once any fallback lookup found something, every remaining padded
@@ -901,13 +915,20 @@ Public Class Form1
             Loop
             txWrite1.Close()
             txReader1.Close()
-            ' The temporary "(删除空行)" copy is removed only when the whole file finished. An
-            ' exception skips this line.
+            ' The temporary "(删除空行)" copy is removed here, or below when the run fails.
             My.Computer.FileSystem.DeleteFile(My.Computer.FileSystem.GetParentPath(TextBox3.Text) & "\" & Replace(My.Computer.FileSystem.GetName(TextBox3.Text), ".txt", "") & "(删除空行).txt")
             TextBox4.Text = "处理完毕，请到被处理文本文件所在目录下看结果！"
             Button3.Enabled = True
         Catch MyError As Exception
-
+            ' A failed run closes the files it left open, keeping the lines already translated,
+            ' removes the temporary copy and says what went wrong.
+            If txWrite1 IsNot Nothing Then txWrite1.Close()
+            If txReader1 IsNot Nothing Then
+                txReader1.Close()
+                My.Computer.FileSystem.DeleteFile(My.Computer.FileSystem.GetParentPath(TextBox3.Text) & "\" & Replace(My.Computer.FileSystem.GetName(TextBox3.Text), ".txt", "") & "(删除空行).txt")
+            End If
+            TextBox4.Text = MyError.Message
+            MsgBox(MyError.Message)
         End Try
     End Sub
     Private Sub Button4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click

@@ -20,7 +20,8 @@ Public Class TranslateTests
                               Assert.Equal("4/4", form.Label5.Text)
                               Assert.Equal("人机速记编码翻译完成！", form.NotifyIcon1.Text)
                           End Sub)
-        ' "a gj": the "+go" rule 1等于[g] failed on "a", and still lets the later rule run on "gj".
+        ' "a gj": the "+go" rule 1等于[g] failed on "a", and still lets the later rule run on "gj",
+        ' whose 备用规则1 finds 个记, so 备用规则2 is not tried.
         Assert.Equal(Translation, File.ReadAllLines(input.Replace("稿.txt", "稿(翻译后结果).txt")))
         Assert.False(File.Exists(input.Replace("稿.txt", "稿(删除空行).txt")))
     End Sub
@@ -48,6 +49,36 @@ Public Class TranslateTests
                               Assert.Equal("处理完毕，请到被处理文本文件所在目录下看结果！", form.TextBox4.Text)
                           End Sub)
         Assert.Equal(Translation, File.ReadAllLines(input.Replace("稿.txt", "稿(翻译后结果).txt")))
+    End Sub
+
+    <Fact>
+    Public Sub Translate_AFailingRuleIsReportedAndKeepsTheLinesBeforeIt()
+        Dim input = NewInput()
+        Dim ruleTable = Path.Combine(Application.StartupPath, "rjsjtj.dat")
+        Dim original = File.ReadAllBytes(ruleTable)
+        Try
+            ' An unmatched "(" in the rule for three-letter words: line 3, "rsj xyz", fails.
+            Dim table As New System.Data.DataSet()
+            table.ReadXml(ruleTable)
+            Dim row = table.Tables("条件规则").Rows(3)
+            row("规则") = Form1.readaccess11(Form1.readaccess22(row("规则")) & "(")
+            table.WriteXml(ruleTable)
+            UiThread.WithForm(Sub(form)
+                                  Dim told = False
+                                  UiThread.Answer(Sub(box)
+                                                      told = True
+                                                      box.Close()
+                                                  End Sub)
+                                  form.TextBox3.Text = input
+                                  form.Button4.PerformClick()
+                                  Assert.True(told)
+                                  Assert.NotEqual("请稍等，正在进行预处理......", form.TextBox4.Text)
+                              End Sub)
+        Finally
+            File.WriteAllBytes(ruleTable, original)
+        End Try
+        Assert.Equal(Translation.Take(2), File.ReadAllLines(input.Replace("稿.txt", "稿(翻译后结果).txt")))
+        Assert.False(File.Exists(input.Replace("稿.txt", "稿(删除空行).txt")))
     End Sub
 
     <Fact>
