@@ -227,23 +227,23 @@ Public Class Form1
     '---------------------------------------------------------------------------------------
     '传入需要处理的字符串zgstring，返回处理后的字符串
     '-----------------------------------------------------------
-    Public Function zidlwwzistring(ByVal zgstring As String, ByVal wwzi As Integer) As String
+    Public Function 取指定位置的字符(ByVal zgstring As String, ByVal 位置 As Integer) As String
         ' Position 0 returns the whole string. A positive position is 1-based. A negative position
         ' counts from the end: for "人机速记a", -3 gives 5+1-3 = 3, which is "速". A start past the end
         ' gives "". A start below 1 throws and is caught, giving "".
         Try
-            zidlwwzistring = ""
-            If wwzi = 0 Then
-                zidlwwzistring = zgstring
-            ElseIf wwzi > 0 Then
-                zidlwwzistring = Mid(zgstring, wwzi, 1)
+            取指定位置的字符 = ""
+            If 位置 = 0 Then
+                取指定位置的字符 = zgstring
+            ElseIf 位置 > 0 Then
+                取指定位置的字符 = Mid(zgstring, 位置, 1)
             Else
-                zidlwwzistring = Mid(zgstring, zgstring.Length + 1 + wwzi, 1)
+                取指定位置的字符 = Mid(zgstring, zgstring.Length + 1 + 位置, 1)
             End If
-            Return zidlwwzistring
+            Return 取指定位置的字符
         Catch MyError As Exception
-            zidlwwzistring = ""
-            Return zidlwwzistring
+            取指定位置的字符 = ""
+            Return 取指定位置的字符
         End Try
     End Function
 
@@ -269,7 +269,7 @@ Public Class Form1
             ' The column must stay in the first [...] of the query, because the readers take the
             ' column name from there. Double quotes in the key are doubled to fit the SQL string
             ' literal.
-            stringtosql = "SELECT " & 需替换的字符串组 & ".[" & 需替换的列 & "] FROM " & 需替换的字符串组 & " where " & 需替换的字符串组 & ".[基码]=""" & Replace(zidlwwzistring(待替换字符串, 基码位置), """", """""") & """"
+            stringtosql = "SELECT " & 需替换的字符串组 & ".[" & 需替换的列 & "] FROM " & 需替换的字符串组 & " where " & 需替换的字符串组 & ".[基码]=""" & Replace(取指定位置的字符(待替换字符串, 基码位置), """", """""") & """"
             Return stringtosql
         Catch MyError As Exception
             stringtosql = ""
@@ -503,7 +503,7 @@ Public Class Form1
                 jmj = InStr(jmi, k, "]")
                 jmS = Mid(k, jmi + 4, jmj - jmi - 4)
                 If strqian <> "" Then
-                    If InStr(zidlwwzistring(待比较字符串, Val(strqian)), jmS) >= 1 Then
+                    If InStr(取指定位置的字符(待比较字符串, Val(strqian)), jmS) >= 1 Then
                         ' The spaces around the result keep it apart from neighbouring tokens.
                         ' They are collapsed below.
                         k = Replace(k, strqian + "不等于[" + jmS + "]", " False ")
@@ -532,7 +532,7 @@ Public Class Form1
                 jmj = InStr(jmi, k, "]")
                 jmS = Mid(k, jmi + 3, jmj - jmi - 3)
                 If strqian <> "" Then
-                    If InStr(zidlwwzistring(待比较字符串, Val(strqian)), jmS) >= 1 Then
+                    If InStr(取指定位置的字符(待比较字符串, Val(strqian)), jmS) >= 1 Then
                         k = Replace(k, strqian + "等于[" + jmS + "]", " True ")
                     Else
                         k = Replace(k, strqian + "等于[" + jmS + "]", " False ")
@@ -785,7 +785,7 @@ Public Class Form1
                                     strSL = " " & strzgz(i) & " "
                                 Else
                                     If encge <> 0 Then
-                                        strSL = zidlwwzistring(strSL, encge)
+                                        strSL = 取指定位置的字符(strSL, encge)
                                     End If
                                 End If
                                 System.Windows.Forms.Application.DoEvents()
@@ -831,7 +831,7 @@ Public Class Form1
 
                                         bzzDTjs = 1
                                         If encge222 <> 0 Then
-                                            strSL222 = zidlwwzistring(strSL222, encge222)
+                                            strSL222 = 取指定位置的字符(strSL222, encge222)
                                         End If
                                     End If
                                     System.Windows.Forms.Application.DoEvents()

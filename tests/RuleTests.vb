@@ -39,11 +39,11 @@ Public Class RuleTests
     <Fact>
     Public Sub CharacterAtPosition()
         UiThread.WithForm(Sub(form)
-                              Assert.Equal("人机速记a", form.zidlwwzistring("人机速记a", 0))
-                              Assert.Equal("机", form.zidlwwzistring("人机速记a", 2))
-                              Assert.Equal("速", form.zidlwwzistring("人机速记a", -3))
-                              Assert.Equal("", form.zidlwwzistring("人机速记a", 9))
-                              Assert.Equal("", form.zidlwwzistring("人机速记a", -9))
+                              Assert.Equal("人机速记a", form.取指定位置的字符("人机速记a", 0))
+                              Assert.Equal("机", form.取指定位置的字符("人机速记a", 2))
+                              Assert.Equal("速", form.取指定位置的字符("人机速记a", -3))
+                              Assert.Equal("", form.取指定位置的字符("人机速记a", 9))
+                              Assert.Equal("", form.取指定位置的字符("人机速记a", -9))
                           End Sub)
     End Sub
 
