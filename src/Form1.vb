@@ -434,10 +434,10 @@ Public Class Form1
             cmd.Connection = objConn
 
             cmd.CommandText = Sqlstring
-            Dim READERtEMP As OleDbDataReader = cmd.ExecuteReader
+            Dim readerTemp As OleDbDataReader = cmd.ExecuteReader
             Dim icount As Integer = 0
-            Do While READERtEMP.Read()
-                strReturn(icount) = readaccess22(READERtEMP.Item(strColumnName.ToString))
+            Do While readerTemp.Read()
+                strReturn(icount) = readaccess22(readerTemp.Item(strColumnName.ToString))
                 icount = icount + 1
                 If icount >= 9999 Then
                     strReturn(icount) = ""
@@ -445,7 +445,7 @@ Public Class Form1
                 End If
             Loop
             strReturn(icount) = ""
-            READERtEMP.Close()
+            readerTemp.Close()
             objConn.Close()
             objConn.Dispose()
 
