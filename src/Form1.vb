@@ -265,7 +265,7 @@ Public Class Form1
             JMweizhi2 = InStr(JMweizhi1 + 1, 未转换的替换规则, ".")
             基码位置 = Val(Mid(未转换的替换规则, 1, JMweizhi1 - 1))
             需替换的字符串组 = Mid(未转换的替换规则, JMweizhi1 + 1, JMweizhi2 - JMweizhi1 - 1)
-            需替换的列 = Mid(未转换的替换规则, JMweizhi2 + 1, 未转换的替换规则.ToString.Length - JMweizhi2)
+            需替换的列 = Mid(未转换的替换规则, JMweizhi2 + 1, 未转换的替换规则.Length - JMweizhi2)
             ' The column must stay in the first [...] of the query, because the readers take the
             ' column name from there. Double quotes in the key are doubled to fit the SQL string
             ' literal.
@@ -310,7 +310,7 @@ Public Class Form1
             Dim readerTemp As OleDbDataReader = cmd.ExecuteReader
 
             readerTemp.Read()
-            重复行数 = Val(readerTemp.Item("Expr1000".ToString))
+            重复行数 = Val(readerTemp.Item("Expr1000"))
             readerTemp.Close()
             objConn.Close()
             objConn.Dispose()
@@ -331,7 +331,7 @@ Public Class Form1
                 readaccess重复 = ""
                 Return readaccess重复
             End If
-            readaccess重复 = readaccess重复 & readerTemp2.Item(strColumnName.ToString)
+            readaccess重复 = readaccess重复 & readerTemp2.Item(strColumnName)
             If 重复行数 = 0 Then
                 readerTemp2.Close()
                 objConn2.Close()
@@ -351,8 +351,8 @@ Public Class Form1
             ' Only count-1 more rows are read, so the count from the first query bounds the loop.
             For i = 1 To 重复行数 - 1
                 If readerTemp2.Read() Then
-                    If InStr(readaccess重复, readerTemp2.Item(strColumnName.ToString)) <= 0 Then
-                        readaccess重复 = readaccess重复 & "(" & readerTemp2.Item(strColumnName.ToString) & ")"
+                    If InStr(readaccess重复, readerTemp2.Item(strColumnName)) <= 0 Then
+                        readaccess重复 = readaccess重复 & "(" & readerTemp2.Item(strColumnName) & ")"
                         重复行数标志 = 重复行数标志 + 1
                         重复行数总标志 = 重复行数总标志 + 1
                     End If
@@ -398,7 +398,7 @@ Public Class Form1
             Dim readerTemp As OleDbDataReader = cmd.ExecuteReader
 
             readerTemp.Read()
-            readaccess = readerTemp.Item(strColumnName.ToString)
+            readaccess = readerTemp.Item(strColumnName)
             readerTemp.Close()
             objConn.Close()
             objConn.Dispose()
@@ -437,7 +437,7 @@ Public Class Form1
             Dim readerTemp As OleDbDataReader = cmd.ExecuteReader
             Dim icount As Integer = 0
             Do While readerTemp.Read()
-                strReturn(icount) = readaccess22(readerTemp.Item(strColumnName.ToString))
+                strReturn(icount) = readaccess22(readerTemp.Item(strColumnName))
                 icount = icount + 1
                 If icount >= 9999 Then
                     strReturn(icount) = ""
@@ -482,7 +482,7 @@ Public Class Form1
             If 待比较字符串 <> "" And 待转换条件字符串 <> "" Then
                 k = Replace(待转换条件字符串, "长度", 待比较字符串.Length)
             Else
-                Return 0
+                Return False
             End If
 
             '不等于转换
