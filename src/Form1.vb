@@ -56,15 +56,14 @@ Public Class Form1
 
             If S = strTemp Then Exit Do
         Loop
-        strTemp = S
-        Return strTemp
+        Return S
     End Function
     '检测括号的匹配性
     Public Function 检测括号(ByVal S As String) As Boolean
         ' Only compares the number of "(" with the number of ")". Order is not checked, so ")("
         ' passes. Empty input gives False.
         Dim lStart As String
-        Dim nCount1, nCount2, i As Integer
+        Dim nCount1, nCount2 As Integer
         lStart = S
         If Len(lStart) <= 0 Then
             检测括号 = False
@@ -449,12 +448,10 @@ Public Class Form1
             objConn.Close()
             objConn.Dispose()
 
-            读条件规则数据库 = strReturn
             Return strReturn
         Catch MyError As Exception
             ' Closing the connection closes its reader too.
             If objConn IsNot Nothing Then objConn.Close()
-            读条件规则数据库 = strReturn
             Return strReturn
         End Try
     End Function
@@ -990,9 +987,7 @@ Public Class Form1
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         TextBox3.Enabled = True
         TextBox3.Visible = True
-        Dim ssl As String = ""
-        ssl = readaccess11(TextBox3.Text)
-        TextBox3.Text = ssl
+        TextBox3.Text = readaccess11(TextBox3.Text)
     End Sub
 
     ''' <summary>
