@@ -665,10 +665,8 @@ Public Class Form1
 
             Button3.Enabled = False
 
-            Dim Dq As Date = Now
             Dim 文件总行数 As Long = 0
             Dim 当前行 As Long = 0
-            Dim r As New System.Text.RegularExpressions.Regex("((25[0-5]|2[0-4]\d|1\d\d|[1-9]\d|\d)\.){3}(25[0-5]|2[0-4]\d|1\d\d|[1-9]\d|\d)")
             TextBox4.Text = "请稍等，正在进行预处理......"
             System.Windows.Forms.Application.DoEvents()
             '预处理，删除多余空行——————————————————————————————————————
